@@ -1,0 +1,56 @@
+Partial Class FormIxleVik
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PanelTopColor As System.Windows.Forms.Panel
+    Friend WithEvents PictureBoxLogo As System.Windows.Forms.PictureBox
+    Friend WithEvents ButtonChat As System.Windows.Forms.Button
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents TextStatusBar As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ButtonAllPCs As System.Windows.Forms.Button
+    Friend WithEvents ButtonRecord As System.Windows.Forms.Button
+    Friend WithEvents ButtonFolder As System.Windows.Forms.Button
+    Friend WithEvents ButtonOptions As System.Windows.Forms.Button
+    Friend WithEvents ButtonStopSharing As System.Windows.Forms.Button
+    Friend WithEvents TextRemotePassword As System.Windows.Forms.TextBox
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BackgroundWorkerStartHost As System.ComponentModel.BackgroundWorker
+    Friend WithEvents TabOptions As TabControl
+    Friend WithEvents TabPageSettings As TabPage
+    Friend WithEvents TabPageDebug As TabPage
+    Friend WithEvents ButtonDebugReport As Button
+    Friend WithEvents TextBoxDebug As TextBox
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents OptionAuth As RadioButton
+    Friend WithEvents LabelAuth As Label
+    Friend WithEvents LabelPassword As Label
+    Friend WithEvents TextProxyUsername As TextBox
+    Friend WithEvents TextProxyPass As TextBox
+    Friend WithEvents LabelUserName As Label
+    Friend WithEvents TextProxyPort As TextBox
+    Friend WithEvents LabelPort As Label
+    Friend WithEvents TextProxyServer As TextBox
+    Friend WithEvents LabelServer As Label
+    Friend WithEvents CheckEnableProxy As CheckBox
+    Friend WithEvents CheckUseHttp As CheckBox
+    Friend WithEvents ButtonViewPC As Button
+    Friend WithEvents TextViewPassword As TextBox
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents LabelP2PStatus As Label
+    Friend WithEvents PictureBoxShowMore As PictureBox
+    Friend WithEvents TabPageSchedule As TabPage
+    Friend WithEvents ContextMenuStripShowMore As ContextMenuStrip
+    Friend WithEvents ToolStripMenuItemShowApp As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemScheduled As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemFullControl As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemInstallReboot As ToolStripMenuItem
+    Friend WithEvents GroupBoxSchedule As GroupBox
+    Friend WithEvents lblPassword As Label
+    Friend WithEvents txtSchPassword As TextBox
+    Friend WithEvents lblEmail As Label
+    Friend WithEvents txtEmail As TextBox
+    Friend WithEvents ButtonSchOutlook As Button
+    Friend WithEvents ButtonInviteUsersWeb As Button
+    Friend WithEvents ButtonStartScheduled As Button
+    Friend WithEvents TabPageShareApplication As TabPage
+    Friend WithEvents ButtonUpdates As Button
+End Class

@@ -1,0 +1,51 @@
+Partial Class FormIxleVik
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ButtonRemoveService As Button
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents ButtonInstallService As Button
+    Friend WithEvents TextBoxServicePassword As TextBox
+    Friend WithEvents TextBoxHostName As TextBox
+    Friend WithEvents TimerSecs As Timer
+    Friend WithEvents SplitContainer1 As SplitContainer
+    Friend WithEvents CheckWinRDP As CheckBox
+    Friend WithEvents ButtonRefreshPCList As Button
+    Friend WithEvents ButtonConnectToPC As Button
+    Friend WithEvents TextServicePass As TextBox
+    Friend WithEvents WebBrowserMyList As WebBrowser
+    Friend WithEvents SplitContainer3 As SplitContainer
+    Friend WithEvents TabPageAll As TabPage
+    Friend WithEvents ButtonShowHelp As Button
+    Friend WithEvents ButtonShowSettings As Button
+    Friend WithEvents ButtonShowReboot As Button
+    Friend WithEvents ButtonShowSchedule As Button
+    Friend WithEvents ButtonShowChat As Button
+    Friend WithEvents ButtonShowShareRegion As Button
+    Friend WithEvents TextDuration As ToolStripStatusLabel
+    Friend WithEvents TimerHostCheck As Timer
+    Friend WithEvents PanelUnlock As Panel
+    Friend WithEvents TextBoxUnlockApp As TextBox
+    Friend WithEvents ButtonUnlock As Button
+    Friend WithEvents LabelAppUnlock As Label
+    Friend WithEvents SplitContainer2 As SplitContainer
+    Friend WithEvents ButtonSharePrimary As Button
+    Friend WithEvents ButtonShareApplciation As Button
+    Friend WithEvents CheckBoxShowSrvPassword As CheckBox
+    Friend WithEvents PictureBoxViewSettings As PictureBox
+    Friend WithEvents ContextMenuStripViewSettings As ContextMenuStrip
+    Friend WithEvents ViewServicePCRebootReconnectToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ViewPCQualityBetter As ToolStripMenuItem
+    Friend WithEvents ViewPCQualityBest As ToolStripMenuItem
+    Friend WithEvents Label7 As Label
+    Friend WithEvents ComboBoxServiceExpiry As ComboBox
+    Friend WithEvents TextBoxServiceEmail As TextBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents CheckUseSocks As CheckBox
+    Friend WithEvents OptionAuth1 As RadioButton
+    Friend WithEvents LabelUserCount As Label
+    Friend WithEvents TextBoxDebugEmail As TextBox
+    Friend WithEvents TabPageReboot As TabPage
+End Class
