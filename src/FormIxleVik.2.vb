@@ -49,7 +49,7 @@ Partial Public Class FormIxleVik
     CaptureScreen()
   End Sub
 
-  Private Sub ToolStripMenuItem6_Click(sender As Object, e As EventArgs)
+  Private Sub ToolStripMenuItem6_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem6.Click
     '"Settings"
     ShowSettingsTabAsMain()
   End Sub
@@ -97,7 +97,7 @@ Partial Public Class FormIxleVik
   End Sub
 
 
-  Private Sub FileTransferBetaToolStripMenuItem_Click(sender As Object, e As EventArgs)
+  Private Sub FileTransferBetaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FolderToolStripMenuItem.Click
     Dim spw As String
     spw = Trim(TextViewPassword.Text)
     ' An empty password, or one still equal to the placeholder label, is rejected with a log
@@ -204,7 +204,7 @@ Partial Public Class FormIxleVik
     End If
   End Sub
 
-  Private Sub CheckBoxFileTransfer_Click(sender As Object, e As EventArgs)
+  Private Sub CheckBoxFileTransfer_Click(sender As Object, e As EventArgs) Handles CheckBoxFileTransfer.Click
     ' The box is flipped only after the prompt is accepted; cancelling returns before the box, the
     ' flag or the saved setting change. Only a running host meeting is asked and restarted.
     If (IsHostMeetingInProgress = True) Then
@@ -235,7 +235,7 @@ Partial Public Class FormIxleVik
 
   End Sub
 
-  Private Sub CheckBoxRemoteInput_Click(sender As Object, e As EventArgs)
+  Private Sub CheckBoxRemoteInput_Click(sender As Object, e As EventArgs) Handles CheckBoxRemoteInput.Click
 
     ' Same confirm, flip, save and restart order as the file transfer handler above.
     If (IsHostMeetingInProgress = True) Then
@@ -264,7 +264,7 @@ Partial Public Class FormIxleVik
 
   End Sub
 
-  Private Sub CheckBoxLocalInput_Click(sender As Object, e As EventArgs)
+  Private Sub CheckBoxLocalInput_Click(sender As Object, e As EventArgs) Handles CheckBoxLocalInput.Click
     ' Same confirm, flip, save and restart order as the file transfer handler above.
     If (IsHostMeetingInProgress = True) Then
       Dim msg = New DialogYesNo()
@@ -302,7 +302,7 @@ Partial Public Class FormIxleVik
   Private Sub ContextMenuStripSharePassword_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs)
   End Sub
 
-  Private Sub CopyShareLinkToClipboardToolStripMenuItem_Click(sender As Object, e As EventArgs)
+  Private Sub CopyShareLinkToClipboardToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyShareLinkToClipboardToolStripMenuItem.Click
     Dim shareLink As String = "https://ixlevik.example/?k=" + TextRemotePassword.Text
     Try
       ' Clipboard access can fail when another process holds it; the error is logged, not raised.
@@ -313,23 +313,23 @@ Partial Public Class FormIxleVik
     End Try
   End Sub
 
-  Private Sub ShareLinkEmailToolStripMenuItem_Click(sender As Object, e As EventArgs)
+  Private Sub ShareLinkEmailToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShareLinkEmailToolStripMenuItem.Click
     InviteUsersViaWeb(False, False)
   End Sub
 
   Private Sub WebBrowserEULA_DocumentCompleted(sender As Object, e As WebBrowserDocumentCompletedEventArgs) Handles WebBrowserEULA.DocumentCompleted
   End Sub
 
-  Private Sub MakeMePresenterToolStripMenuItem_Click(sender As Object, e As EventArgs)
+  Private Sub MakeMePresenterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MakeMePresenterToolStripMenuItem.Click
     MakeMePresenter()
   End Sub
 
-  Private Sub ViewNewPresenterToolStripMenuItem_Click(sender As Object, e As EventArgs)
+  Private Sub ViewNewPresenterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ViewNewPresenterToolStripMenuItem.Click
     ViewNewPresenter()
   End Sub
 
 
-  Private Sub PictureBoxCloseSettings_Click(sender As Object, e As EventArgs)
+  Private Sub PictureBoxCloseSettings_Click(sender As Object, e As EventArgs) Handles PictureBoxCloseSettings.Click
     Dim swh As Boolean = False
     SaveProxySettings()
 
@@ -346,7 +346,7 @@ Partial Public Class FormIxleVik
     ShowFreeFooter()
   End Sub
 
-  Private Sub AnnotationDrawOnScreenToolStripMenuItem_Click(sender As Object, e As EventArgs)
+  Private Sub AnnotationDrawOnScreenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AnnotationDrawOnScreenToolStripMenuItem.Click
     HandleScreenDraw()
   End Sub
 
@@ -357,11 +357,11 @@ Partial Public Class FormIxleVik
   Private Sub ListBoxActiveWindows_SelectedIndexChanged(sender As Object, e As EventArgs)
   End Sub
 
-  Private Sub PictureBox1_Click(sender As Object, e As EventArgs)
+  Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
     GetActiveWindows()
   End Sub
 
-  Private Sub CheckUseP2PSrv_CheckedChanged(sender As Object, e As EventArgs)
+  Private Sub CheckUseP2PSrv_CheckedChanged(sender As Object, e As EventArgs) Handles CheckUseP2PSrv.CheckedChanged
 
 
     ' P2PACTIVE and the client-side box follow the service-side box, and both are set before
@@ -377,7 +377,7 @@ Partial Public Class FormIxleVik
 
   End Sub
 
-  Private Sub ToolStripMenuItemOptShareFile_Click(sender As Object, e As EventArgs)
+  Private Sub ToolStripMenuItemOptShareFile_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemOptShareFile.Click
     GoToDefaultServiceTab()
     ShareFile()
   End Sub
@@ -387,7 +387,7 @@ Partial Public Class FormIxleVik
 
   End Sub
 
-  Private Sub ButtonMonitor_Click(sender As Object, e As EventArgs)
+  Private Sub ButtonMonitor_Click(sender As Object, e As EventArgs) Handles ButtonMonitor.Click
     Dim ploc As String = "powershell"
 
     Dim pspath As String = GetServicePath()
@@ -402,11 +402,11 @@ Partial Public Class FormIxleVik
 
   End Sub
 
-  Private Sub ButtonDesktopModeHelp_Click(sender As Object, e As EventArgs)
+  Private Sub ButtonDesktopModeHelp_Click(sender As Object, e As EventArgs) Handles ButtonDesktopModeHelp.Click
     OpenBrowser("https://ixlevik.example/service/faq/desktop-mode.html")
   End Sub
 
-  Private Sub ButtonDesktopMode_Click(sender As Object, e As EventArgs)
+  Private Sub ButtonDesktopMode_Click(sender As Object, e As EventArgs) Handles ButtonDesktopMode.Click
     ' This account value cannot use desktop mode; the check comes before either prompt.
     If (ci = "ixlevik") Then
       MsgBoxGarvalin("Invalid account. Please contact support@ixlevik.example")
@@ -493,7 +493,7 @@ Partial Public Class FormIxleVik
   Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
   End Sub
 
-  Private Sub Button1_Click_3(sender As Object, e As EventArgs)
+  Private Sub Button1_Click_3(sender As Object, e As EventArgs) Handles ButtonRefreshPCList.Click
 
 
     RefreshServicePCList(True)
@@ -506,7 +506,7 @@ Partial Public Class FormIxleVik
 
   End Sub
 
-  Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+  Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellClick
     Dim deviceId As Object
     Dim deviceIdVersion As Object
     Dim notesVal As Object
@@ -553,7 +553,7 @@ Partial Public Class FormIxleVik
     End If
   End Sub
 
-  Private Sub DataGridView1_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs)
+  Private Sub DataGridView1_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs) Handles DataGridView1.CellPainting
     If ((DataGridView1.Columns(e.ColumnIndex).Name = "Options") And (e.RowIndex >= 0)) Then
       ' The default cell is painted first and the icon drawn over it; Handled = True stops the
       ' grid painting the cell again. Header cells (row -1) keep default painting.
@@ -573,11 +573,11 @@ Partial Public Class FormIxleVik
 
   End Sub
 
-  Private Sub ButtonRefreshPCListCenter_Click(sender As Object, e As EventArgs)
+  Private Sub ButtonRefreshPCListCenter_Click(sender As Object, e As EventArgs) Handles ButtonRefreshPCListCenter.Click
     RefreshServicePCList(True)
   End Sub
 
-  Private Sub LinkLabelPCHelp_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+  Private Sub LinkLabelPCHelp_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabelPCHelp.LinkClicked
     OpenBrowser("https://ixlevik.example/feedback.html")
   End Sub
 
@@ -586,7 +586,7 @@ Partial Public Class FormIxleVik
 
   End Sub
 
-  Private Sub FileSystemWatcher1_Created(sender As Object, e As FileSystemEventArgs)
+  Private Sub FileSystemWatcher1_Created(sender As Object, e As FileSystemEventArgs) Handles FileSystemWatcher1.Created
     ' Only a file named smvnview.dat restarts viewing, and only while no host meeting runs.
     If ((IsHostMeetingInProgress = False) And (e.Name = "smvnview.dat")) Then
       LogMsg("Restarting Session", 0)

@@ -45,4 +45,29 @@ Partial Class FormIxleVik
     Friend WithEvents WebBrowserEULA As WebBrowser
     Friend WithEvents EulaCancel As Button
     Friend WithEvents EulaOK As Button
+    Friend WithEvents GroupBoxDesktopMode As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonDesktopModeHelp As System.Windows.Forms.Button
+    Friend WithEvents LinkLabelPCHelp As System.Windows.Forms.LinkLabel
+    Friend WithEvents ButtonRefreshPCListCenter As System.Windows.Forms.Button
+    Friend WithEvents ButtonLoginToViewPCs As System.Windows.Forms.Button
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ListBoxActiveWindows As System.Windows.Forms.ListBox
+    Friend WithEvents PictureBoxCloseSettings As System.Windows.Forms.PictureBox
+    Friend WithEvents ButtonMonitor As System.Windows.Forms.Button
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemOptShareFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnnotationDrawOnScreenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MakeMePresenterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewNewPresenterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemSwitch As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItemDesktopMode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SystemTrayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStripSharePassword As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents CopyShareLinkToClipboardToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShareLinkEmailToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WebBrowserFreeFooter As System.Windows.Forms.WebBrowser
+    Friend WithEvents ToolTip2 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip3 As System.Windows.Forms.ToolTip
+    Friend WithEvents PanelGrayColor2 As System.Windows.Forms.Panel
+    Friend WithEvents FileSystemWatcher1 As System.IO.FileSystemWatcher
 End Class
