@@ -261,8 +261,9 @@ Public Module ModUtil
     Public Sub OpenBrowser(url As String)
         Try
             Process.Start(WebURL(url))
-        Catch ex As Exception
-            LogDebug("Browser " & url & ": " & ex.Message)
+        Catch ex As ComponentModel.Win32Exception
+            ' Mono 6.8 on Linux no longer hands an address to xdg-open by itself.
+            ExecCmd("xdg-open", """" & WebURL(url) & """", GetProcessInfoEmpty(), True, False, "")
         End Try
     End Sub
 

@@ -14,7 +14,7 @@ Public NotInheritable Class SplashScreen
     End Sub
     Public Sub CenterForm(ByVal oForm)
         On Error Resume Next
-        oForm.Move((My.Computer.Screen.WorkingArea.Width - oForm.Width) / 2, (My.Computer.Screen.WorkingArea.Height - oForm.Height) / 2)
+        oForm.SetDesktopLocation((My.Computer.Screen.WorkingArea.Width - oForm.Width) / 2, (My.Computer.Screen.WorkingArea.Height - oForm.Height) / 2)
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick

@@ -1,0 +1,87 @@
+Public Class ToolsTests
+    Public Sub ScreenShotAndFileAreSharedWithTheMeeting()
+        MainWindow()
+        MainForm.TextViewPassword.Text = "626262626"
+        Dim uploads As String = StateFile(IO.Path.Combine("uploads", "626262626"))
+        MainForm.ToolStripMenuItem5.PerformClick()
+        Assert.True(IO.Directory.GetFiles(uploads, "ScreenShot_*.png").Length > 0)
+
+        Dim sharedFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "sharedFile-" & Now.Ticks & ".txt")
+        IO.File.WriteAllText(sharedFile, "for the meeting")
+        WithDialogs(Sub() MainForm.ToolStripMenuItem4.PerformClick(),
+                    Sub(dialog)
+                        Dim parts = Descendants(dialog)
+                        parts.OfType(Of ComboBox)().First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = sharedFile
+                        parts.OfType(Of Button)().First(Function(button) button.Text = "Open").PerformClick()
+                    End Sub)
+        Assert.Equal("for the meeting", IO.File.ReadAllText(IO.Path.Combine(uploads, IO.Path.GetFileName(sharedFile))))
+    End Sub
+
+    Public Sub RecordStartsTheRecorder()
+        MainWindow()
+        Dim starts As Integer = LogText("recorder.log").Split(ChrW(10)).Count(Function(line) line.Contains("started"))
+        MainForm.ToolStripMenuItem1.PerformClick()
+        Assert.True(WaitFor(Function() LogText("recorder.log").Split(ChrW(10)).Count(Function(line) line.Contains("started: -o")) > starts))
+    End Sub
+
+    Public Sub ShareLinkIsCopiedAndMailed()
+        StartMeeting()
+        Dim password As String = MainForm.TextRemotePassword.Text
+        MainForm.CopyShareLinkToClipboardToolStripMenuItem.PerformClick()
+        Assert.Equal("https://ixlevik.example/?k=" & password, Clipboard.GetText())
+        MainForm.ShareLinkEmailToolStripMenuItem.PerformClick()
+        Assert.True(WaitFor(Function() LogText("xdg-open.log").Contains("/invite.php?ri=" & password & "&ci=tordeno")))
+        MainForm.StopSharingMain(False)
+    End Sub
+
+    Public Sub DrawingLeavesALineUntilCleared()
+        MainWindow()
+        MainForm.ButtonDraw.PerformClick()
+        Dim draw = TordeNo.My.MyProject.Forms.FormDraw
+        Dim control = TordeNo.My.MyProject.Forms.FormDrawControl
+        Assert.True(draw.Visible And control.Visible)
+        Invoke(draw, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 100, 100, 0))
+        Invoke(draw, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 300, 100, 0))
+        Assert.Equal(Color.Red.ToArgb(), PixelAt(draw, 200, 100))
+        control.ButtonClear.PerformClick()
+        Assert.NotEqual(Color.Red.ToArgb(), PixelAt(draw, 200, 100))
+        control.ButtonClose.PerformClick()
+        Assert.True(draw.IsDisposed And control.IsDisposed)
+    End Sub
+
+    Public Sub ProxyAndP2PSettingsSurviveARestart()
+        MainWindow().ShowSettings()
+        MainForm.TextProxyServer.Text = "127.0.0.1"
+        MainForm.TextProxyPort.Text = "3128"
+        MainForm.TextProxyUsername.Text = "proxyuser"
+        MainForm.OptionAuth1.Checked = True
+        MainForm.CheckEnableProxy.Checked = True
+        Assert.True(MainForm.GroupBox1.Visible)
+        Assert.Equal(New Uri("http://127.0.0.1:3128/"), CType(Net.WebRequest.DefaultWebProxy, Net.WebProxy).Address)
+        MainForm.CheckUseP2PSrv.Checked = True
+        Assert.True(P2PACTIVE And MainForm.CheckUseP2P.Checked)
+        Invoke(MainForm.PictureBoxCloseSettings, "OnClick", EventArgs.Empty)
+
+        MainForm.Close()
+        P2PACTIVE = False
+        MainWindow().ShowSettings()
+        Assert.Equal("3128", MainForm.TextProxyPort.Text)
+        Assert.Equal("proxyuser", MainForm.TextProxyUsername.Text)
+        Assert.True(MainForm.OptionAuth1.Checked And MainForm.CheckEnableProxy.Checked And MainForm.CheckUseP2PSrv.Checked)
+
+        MainForm.CheckEnableProxy.Checked = False
+        MainForm.CheckUseP2PSrv.Checked = False
+        Assert.Null(Net.WebRequest.DefaultWebProxy)
+    End Sub
+
+    Private Function Descendants(parent As Control) As List(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(part) {part}.Concat(Descendants(part))).ToList()
+    End Function
+
+    Private Function PixelAt(window As Form, x As Integer, y As Integer) As Integer
+        Using picture As New Bitmap(window.Width, window.Height)
+            window.DrawToBitmap(picture, New Rectangle(0, 0, window.Width, window.Height))
+            Return picture.GetPixel(x, y).ToArgb()
+        End Using
+    End Function
+End Class
