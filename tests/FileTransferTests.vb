@@ -62,6 +62,8 @@ Public Class FileTransferTests
         Assert.True(window.clsFileTransferClient.ClientMakeDirOnGarvalinServer("R:\" & remoteFolder & "\made"))
         Assert.True(IO.Directory.Exists(IO.Path.Combine(remoteRoot, "made")))
         window.Close()
+        IO.Directory.Delete(remoteRoot, True)
+        IO.Directory.Delete(localFolder, True)
     End Sub
 
     Public Sub CancelStopsALargeTransfer()
@@ -76,6 +78,7 @@ Public Class FileTransferTests
         WithDialogs(Sub() window.ButtonCancel.PerformClick(), Sub(dialog) CType(dialog, DialogYesNo).OK_Button.PerformClick())
         Assert.True(WaitFor(Function() Not window.ProgressBar1.Visible And window.ProgressBar1.Value = 0, 30000))
         Assert.True(WaitFor(Function() Not IO.File.Exists(IO.Path.Combine(StateFile("ftroot"), remoteFolder, "big.bin"))))
+        IO.Directory.Delete(IO.Path.Combine(StateFile("ftroot"), remoteFolder), True)
         IO.Directory.Delete(localFolder, True)
         window.Close()
     End Sub

@@ -17,6 +17,15 @@ Public Class ViewerTests
         MainForm.StopSharingMain(False)
     End Sub
 
+    Public Sub NewViewFileRestartsTheSession()
+        MainWindow()
+        MainForm.TextViewPassword.Text = ""
+        IO.File.WriteAllText(IO.Path.Combine(GetAppPath(), "smvnview.dat"), "")
+        Assert.True(WaitFor(Function() MainForm.TextBoxDebug.Text.Contains("Restarting Session")))
+        Assert.True(WaitFor(Function() MainForm.TextStatusBar.Text.EndsWith("Please enter a valid meeting password.")))
+        IO.File.Delete(IO.Path.Combine(GetAppPath(), "smvnview.dat"))
+    End Sub
+
     Public Sub PresenterSwitchUsesTheSameMeeting()
         StartMeeting()
         Dim viewed As Integer = CountLines("vncviewer.log", "auth=OK")
