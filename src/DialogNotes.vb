@@ -1,25 +1,12 @@
 ''' <summary>
-''' Shows the notes of a service PC in TextBoxNotes.
+''' Shows the notes of a service PC: the program's message dialog, its text box named for the notes.
 ''' </summary>
 Public Class DialogNotes
-    Inherits Form
+    Inherits DialogGarvalinMsg
 
-    Friend WithEvents TextBoxNotes As New TextBox()
-    Friend WithEvents OK_Button As New Button()
-
-    Public Sub New()
-        TextBoxNotes.SetBounds(12, 12, 396, 150)
-        TextBoxNotes.Multiline = True
-        TextBoxNotes.ReadOnly = True
-        OK_Button.SetBounds(328, 172, 80, 28)
-        OK_Button.Text = "OK"
-        OK_Button.DialogResult = DialogResult.OK
-        Controls.AddRange(New Control() {TextBoxNotes, OK_Button})
-        AcceptButton = OK_Button
-        ClientSize = New Size(420, 212)
-        FormBorderStyle = FormBorderStyle.FixedDialog
-        MaximizeBox = False
-        MinimizeBox = False
-        ShowInTaskbar = False
-    End Sub
+    Friend ReadOnly Property TextBoxNotes As TextBox
+        Get
+            Return TextBox1
+        End Get
+    End Property
 End Class

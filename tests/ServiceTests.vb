@@ -30,9 +30,13 @@ Public Class ServiceTests
         row.Selected = True
         WithDialogs(Sub() Invoke(MainForm.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(column, row.Index)),
                     Sub(dialog)
-                        If TypeOf dialog Is DialogNotes Then shown = dialog.Text & "|" & CType(dialog, DialogNotes).TextBoxNotes.Text
-                        If TypeOf dialog Is DialogGarvalinMsg Then shown = CType(dialog, DialogGarvalinMsg).TextBox1.Text
-                        If TypeOf dialog Is DialogPCOptions Then shown = dialog.Text
+                        If TypeOf dialog Is DialogNotes Then
+                            shown = dialog.Text & "|" & CType(dialog, DialogNotes).TextBoxNotes.Text
+                        ElseIf TypeOf dialog Is DialogGarvalinMsg Then
+                            shown = CType(dialog, DialogGarvalinMsg).TextBox1.Text
+                        ElseIf TypeOf dialog Is DialogPCOptions Then
+                            shown = dialog.Text
+                        End If
                         dialog.Close()
                     End Sub)
         Return shown
