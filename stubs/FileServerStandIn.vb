@@ -13,12 +13,7 @@ Module FileServerStandIn
         Dim listener As New TcpListener(IPAddress.Loopback, port)
         listener.Start()
         Log("ftserver", "listening on 127.0.0.1:" & port & ", root " & root)
-        Do
-            Dim c = listener.AcceptTcpClient()
-            Dim t As New Thread(Sub() Serve(c))
-            t.IsBackground = True
-            t.Start()
-        Loop
+        ServeEachClient(listener, AddressOf Serve)
     End Sub
 
     Private Sub Serve(c As TcpClient)

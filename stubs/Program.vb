@@ -55,6 +55,18 @@ Module Program
         Return def
     End Function
 
+    ''' <summary>
+    ''' Accepts clients forever, each served on a thread of its own.
+    ''' </summary>
+    Public Sub ServeEachClient(listener As TcpListener, serve As Action(Of TcpClient))
+        Do
+            Dim client = listener.AcceptTcpClient()
+            Dim t As New Thread(Sub() serve(client))
+            t.IsBackground = True
+            t.Start()
+        Loop
+    End Sub
+
     Sub RecordStart(role As String, args() As String)
         Log(role, "started: " & String.Join(" ", args))
         Thread.Sleep(Timeout.Infinite)

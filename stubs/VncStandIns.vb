@@ -15,12 +15,7 @@ Module VncHostStandIn
             Log("vnchost", "cannot listen on port " & port & ": " & ex.Message)
             Environment.Exit(1)
         End Try
-        Do
-            Dim client = listener.AcceptTcpClient()
-            Dim t As New Thread(Sub() Serve(client))
-            t.IsBackground = True
-            t.Start()
-        Loop
+        ServeEachClient(listener, AddressOf Serve)
     End Sub
 
     Private Sub Serve(client As TcpClient)
