@@ -517,14 +517,13 @@ Partial Public Class FormIxleVik
       Exit Sub
     End If
 
-    ' Values come from the first selected row, not from e.RowIndex, so a row must be selected when
-    ' a cell is clicked. Column 0 holds the PC name, 2 the notes, 3 the version and 5 the options
-    ' button.
-    deviceId = Me.DataGridView1.SelectedRows(0).Cells(0).Value
-    deviceIdVersion = Me.DataGridView1.SelectedRows(0).Cells(3).Value
+    ' Values come from the clicked row (under Mono the click comes before the row is selected).
+    ' Column 0 holds the PC name, 2 the notes, 3 the version and 5 the options button.
+    deviceId = Me.DataGridView1.Rows(e.RowIndex).Cells(0).Value
+    deviceIdVersion = Me.DataGridView1.Rows(e.RowIndex).Cells(3).Value
 
     If (e.ColumnIndex = 2) Then
-      notesVal = Me.DataGridView1.SelectedRows(0).Cells(2).Value
+      notesVal = Me.DataGridView1.Rows(e.RowIndex).Cells(2).Value
 
       DialogNotes.TextBoxNotes.Text = notesVal
       DialogNotes.Text = "Notes : " & deviceId & " : " & deviceIdVersion

@@ -8,6 +8,8 @@ Partial Public Class FormIxleVik
         viewNewPresenterMenu = ViewNewPresenterToolStripMenuItem
         TabOptions.ContextMenuStrip = ContextMenuStripTabOptions
         TextRemotePassword.ContextMenuStrip = ContextMenuStripSharePassword
+        ' Mono's TextBox brings its own menu, which would be shown instead of the strip.
+        TextRemotePassword.ContextMenu = Nothing
         ' The designer's ".\" is not watched under Mono; the program's own folder is the same place.
         FileSystemWatcher1.Path = GetAppPath()
         Dim languageIndex As Integer = 0

@@ -24,11 +24,20 @@ Public Class ServiceTests
         Return MainForm.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(row) CStr(row.Cells(3).Value) = version)
     End Function
 
+    ''' <summary>
+    ''' A mouse click on the cell while another row is the selected one, as a user clicks.
+    ''' </summary>
     Private Function MessageOfCellClick(row As DataGridViewRow, column As Integer) As String
         Dim shown As String = ""
-        MainForm.DataGridView1.ClearSelection()
-        row.Selected = True
-        WithDialogs(Sub() Invoke(MainForm.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(column, row.Index)),
+        Dim grid = MainForm.DataGridView1
+        grid.ClearSelection()
+        grid.Rows((row.Index + 1) Mod grid.Rows.Count).Selected = True
+        Dim cell As Rectangle = grid.GetCellDisplayRectangle(column, row.Index, False)
+        Dim press As New MouseEventArgs(MouseButtons.Left, 1, cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2, 0)
+        WithDialogs(Sub()
+                        Invoke(grid, "OnMouseDown", press)
+                        Invoke(grid, "OnMouseUp", press)
+                    End Sub,
                     Sub(dialog)
                         If TypeOf dialog Is DialogNotes Then
                             shown = dialog.Text & "|" & CType(dialog, DialogNotes).TextBoxNotes.Text

@@ -24,6 +24,8 @@ Public Module TestRunner
         Next
         Console.WriteLine(passed & " passed, " & failed & " failed")
         Console.Out.Flush()
+        ' A test that failed mid-meeting leaves its VNC host running, to answer the next run's viewer.
+        TerminateGARVALINProcess(procInfoVncHost)
         ' The meeting's threads and sockets would keep the process alive.
         Environment.Exit(If(failed = 0, 0, 1))
         Return 0

@@ -22,13 +22,24 @@ Public Class ToolsTests
         Dim starts As Integer = LogText("recorder.log").Split(ChrW(10)).Count(Function(line) line.Contains("started"))
         MainForm.ToolStripMenuItem1.PerformClick()
         Assert.True(WaitFor(Function() LogText("recorder.log").Split(ChrW(10)).Count(Function(line) line.Contains("started: -o")) > starts))
+        EndRecorders()
     End Sub
 
     Public Sub ShareLinkIsCopiedAndMailed()
         StartMeeting()
         Dim password As String = MainForm.TextRemotePassword.Text
-        MainForm.CopyShareLinkToClipboardToolStripMenuItem.PerformClick()
-        Assert.Equal("https://ixlevik.example/?k=" & password, Clipboard.GetText())
+        ' A right-click on the password opens the share-link menu; Escape ends any other menu, which
+        ' would hold the test in its own loop.
+        Using escape As New Timer() With {.Interval = 3000}
+            AddHandler escape.Tick, Sub() Process.Start("xdotool", "key Escape").WaitForExit()
+            escape.Start()
+            ClickAt(MainForm.TextRemotePassword, New Point(10, 5), "3")
+            Assert.True(WaitFor(Function() MainForm.ContextMenuStripSharePassword.Visible, 2000))
+        End Using
+        Dim copyItem = MainForm.CopyShareLinkToClipboardToolStripMenuItem
+        Assert.True(copyItem.Visible And MainForm.ShareLinkEmailToolStripMenuItem.Visible)
+        ClickAt(MainForm.ContextMenuStripSharePassword, New Point(copyItem.Bounds.X + 20, copyItem.Bounds.Y + copyItem.Bounds.Height \ 2), "1")
+        Assert.True(WaitFor(Function() Clipboard.GetText() = "https://ixlevik.example/?k=" & password))
         MainForm.ShareLinkEmailToolStripMenuItem.PerformClick()
         Assert.True(WaitFor(Function() LogText("xdg-open.log").Contains("/invite.php?ri=" & password & "&ci=tordeno")))
         MainForm.StopSharingMain(False)

@@ -91,6 +91,28 @@ Public Module UiHelpers
         Assert.True(WaitFor(Function() LogText("web.log").Split(ChrW(10)).Count(Function(line) line.Contains("registered port")) > registered))
     End Sub
 
+    ''' <summary>
+    ''' A real click of the X server's mouse at a point of the control ("1" left, "3" right).
+    ''' </summary>
+    Public Sub ClickAt(target As Control, where As Point, button As String)
+        Dim onScreen As Point = target.PointToScreen(where)
+        Process.Start("xdotool", "mousemove " & onScreen.X & " " & onScreen.Y & " click " & button).WaitForExit()
+    End Sub
+
+    ''' <summary>
+    ''' Ends the recorder stand-ins that the program started: it keeps no handle of its own to them.
+    ''' </summary>
+    Public Sub EndRecorders()
+        For Each running In Process.GetProcesses()
+            Dim commandLine As String = ""
+            Try
+                commandLine = IO.File.ReadAllText("/proc/" & running.Id & "/cmdline")
+            Catch ex As Exception
+            End Try
+            If commandLine.Contains("TordeNoStubs.exe" & ChrW(0) & "recorder") Then running.Kill()
+        Next
+    End Sub
+
     Public Sub Invoke(target As Object, handler As String, ParamArray args() As Object)
         target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(target, args)
     End Sub

@@ -21,9 +21,12 @@ Public Class ViewerTests
         MainWindow()
         MainForm.TextViewPassword.Text = ""
         IO.File.WriteAllText(IO.Path.Combine(GetAppPath(), "smvnview.dat"), "")
-        Assert.True(WaitFor(Function() MainForm.TextBoxDebug.Text.Contains("Restarting Session")))
-        Assert.True(WaitFor(Function() MainForm.TextStatusBar.Text.EndsWith("Please enter a valid meeting password.")))
-        IO.File.Delete(IO.Path.Combine(GetAppPath(), "smvnview.dat"))
+        Try
+            Assert.True(WaitFor(Function() MainForm.TextBoxDebug.Text.Contains("Restarting Session")))
+            Assert.True(WaitFor(Function() MainForm.TextStatusBar.Text.EndsWith("Please enter a valid meeting password.")))
+        Finally
+            IO.File.Delete(IO.Path.Combine(GetAppPath(), "smvnview.dat"))
+        End Try
     End Sub
 
     Public Sub PresenterSwitchUsesTheSameMeeting()
