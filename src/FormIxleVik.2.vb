@@ -15,7 +15,7 @@ Partial Public Class FormIxleVik
   Friend WithEvents ButtonDesktopMode As Button
   Friend WithEvents DataGridView1 As DataGridView
 
-  Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click
+  Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click, ButtonFolder.Click
     '"File Transfer"
     GoToDefaultServiceTab()
     OpenBrowser(URL_SHARED_FOLDER + "?as=1&ci=" + ci)
@@ -38,13 +38,13 @@ Partial Public Class FormIxleVik
     ShareFile()
   End Sub
 
-  Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
+  Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click, ButtonRecord.Click, RecordToolStripMenuItem.Click
     '"Record Screen"
     GoToDefaultServiceTab()
     LaunchRecording()
   End Sub
 
-  Private Sub ToolStripMenuItem5_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem5.Click
+  Private Sub ToolStripMenuItem5_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem5.Click, ScreenShotToolStripMenuItem1.Click
     GoToDefaultServiceTab()
     CaptureScreen()
   End Sub
@@ -68,7 +68,7 @@ Partial Public Class FormIxleVik
     SplitContainer3.Dock = DockStyle.Fill
   End Sub
 
-  Private Sub ToolStripMenuItem7_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem7.Click
+  Private Sub ToolStripMenuItem7_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem7.Click, DebugReportToolStripMenuItem.Click, ButtonShowHelp.Click
     ShowOptionsTabAsMain()
   End Sub
 
@@ -90,7 +90,7 @@ Partial Public Class FormIxleVik
   End Sub
 
 
-  Private Sub ShareApplicationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShareApplicationToolStripMenuItem.Click
+  Private Sub ShareApplicationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShareApplicationToolStripMenuItem.Click, ToolStripMenuItemShowApp.Click, ButtonShowShareRegion.Click
     TabOptions.SelectedTab = TabPageShareApplication
     TabOptions.Show()
     FixFormSize()
@@ -117,7 +117,7 @@ Partial Public Class FormIxleVik
     End If
   End Sub
 
-  Private Sub ChatToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChatToolStripMenuItem.Click
+  Private Sub ChatToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChatToolStripMenuItem.Click, ButtonChat.Click, ToolStripMenuItem2.Click, ButtonShowChat.Click
     HandleChatClick()
   End Sub
 

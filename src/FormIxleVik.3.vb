@@ -137,6 +137,39 @@ Partial Public Class FormIxleVik
         OnViewButtonPressed()
     End Sub
 
+    Private Sub ButtonAllPCs_Click(sender As Object, e As EventArgs) Handles ButtonAllPCs.Click
+        TabOptions.SelectedTab = TabPageViewService
+        TabOptions.Show()
+        FixFormSize()
+        RefreshServicePCList(False)
+    End Sub
+
+    Private Sub SettingsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SettingsToolStripMenuItem.Click, ButtonShowSettings.Click
+        ShowSettings()
+    End Sub
+
+    Private Sub ButtonShowReboot_Click(sender As Object, e As EventArgs) Handles ButtonShowReboot.Click
+        GoToDefaultServiceTab()
+    End Sub
+
+    ''' <summary>
+    ''' The meeting clock: counts the running host meeting's seconds into TextDuration and stops
+    ''' sharing once the port manager's auto-disconnect time is reached.
+    ''' </summary>
+    Private Sub TimerSecs_Tick(sender As Object, e As EventArgs) Handles TimerSecs.Tick
+        If Not IsHostMeetingInProgress Then
+            Exit Sub
+        End If
+        durationSecsTotal += 1
+        durationHours = durationSecsTotal \ 3600
+        durationMins = (durationSecsTotal \ 60) Mod 60
+        durationSecs = durationSecsTotal Mod 60
+        TextDuration.Text = Format(durationHours, "00") & ":" & Format(durationMins, "00") & ":" & Format(durationSecs, "00")
+        If autoDisconnectTimeSecs > 0 And durationSecsTotal >= autoDisconnectTimeSecs Then
+            StopSharingMain(False)
+        End If
+    End Sub
+
     Private Sub ButtonLoginToViewPCs_Click(sender As Object, e As EventArgs) Handles ButtonLoginToViewPCs.Click
         ShowFormInCenterOfParentDialog(LoginFormGarvalin, Me)
         If LoginFormGarvalin.isLoggedIn Then

@@ -33,6 +33,16 @@ Public Class FormTray
 
     End Sub
 
+    Private Sub ShareAWindowToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShareAWindowToolStripMenuItem.Click
+        MakeVisible()
+        FormIxleVik.ShareApplicationToolStripMenuItem.PerformClick()
+    End Sub
+
+    Private Sub ViewRemotePCToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ViewRemotePCToolStripMenuItem.Click
+        MakeVisible()
+        FormIxleVik.OnViewButtonPressed()
+    End Sub
+
     Public Sub MakeVisible()
 
 

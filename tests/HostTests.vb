@@ -26,6 +26,21 @@ Public Class HostTests
         Assert.ThrowsAny(Of Exception)(Function() ReadGreeting(meetingPort))
     End Sub
 
+    Public Sub MeetingClockRunsUntilTheAutoDisconnectTime()
+        StartMeeting()
+        Dim meetingPort As Integer = portRegisteredAtSSHServer
+        Dim shown As String = MainForm.TextDuration.Text
+        Assert.True(WaitFor(Function() MainForm.TextDuration.Text <> shown))
+        autoDisconnectTimeSecs = 3727
+        durationSecsTotal = 3724
+        Assert.True(WaitFor(Function() MainForm.TextDuration.Text = "01:02:05"))
+        Assert.True(IsHostMeetingInProgress)
+        Assert.True(WaitFor(Function() Not IsHostMeetingInProgress))
+        Assert.Equal("01:02:07", MainForm.TextDuration.Text)
+        Assert.False(MainForm.ButtonStopSharing.Visible)
+        Assert.Contains("stopped port " & meetingPort, LogText("web.log"))
+    End Sub
+
     Public Sub PortManagerReplyAndConsentDecideTheStart()
         MainWindow()
         Dim requests As Integer = CountOf(LogText("web.log"), "getport.php")

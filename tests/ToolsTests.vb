@@ -25,6 +25,25 @@ Public Class ToolsTests
         EndRecorders()
     End Sub
 
+    Public Sub BigButtonsRunTheirActions()
+        MainWindow()
+        MainForm.TabOptions.Hide()
+        MainForm.ButtonAllPCs.PerformClick()
+        Assert.True(MainForm.TabOptions.Visible)
+        Assert.Same(MainForm.TabPageViewService, MainForm.TabOptions.SelectedTab)
+
+        MainForm.TextViewPassword.Text = "535353535"
+        MainForm.ButtonChat.PerformClick()
+        Assert.True(WaitFor(Function() LogText("xdg-open.log").Contains("/chat.php?as=1&ci=tordeno&ri=535353535")))
+        Dim starts As Integer = LogText("recorder.log").Split(ChrW(10)).Count(Function(line) line.Contains("started: -o"))
+        Dim folders As Integer = LogText("xdg-open.log").Split(ChrW(10)).Count(Function(line) line.EndsWith("/folder.php?as=1&ci=tordeno"))
+        MainForm.ButtonRecord.PerformClick()
+        MainForm.ButtonFolder.PerformClick()
+        Assert.True(WaitFor(Function() LogText("recorder.log").Split(ChrW(10)).Count(Function(line) line.Contains("started: -o")) > starts))
+        Assert.True(WaitFor(Function() LogText("xdg-open.log").Split(ChrW(10)).Count(Function(line) line.EndsWith("/folder.php?as=1&ci=tordeno")) > folders))
+        EndRecorders()
+    End Sub
+
     Public Sub ShareLinkIsCopiedAndMailed()
         StartMeeting()
         Dim password As String = MainForm.TextRemotePassword.Text
