@@ -43,10 +43,10 @@ Public Class HostTests
 
     Public Sub PortManagerReplyAndConsentDecideTheStart()
         MainWindow()
-        Dim requests As Integer = CountOf(LogText("web.log"), "getport.php")
+        Dim requests As Integer = CountLines("web.log", "getport.php")
         WithDialogs(Sub() MainForm.StartHost(""),
                     Sub(dialog) CType(dialog, FormConfirmation).Button2.PerformClick())
-        Assert.Equal(requests, CountOf(LogText("web.log"), "getport.php"))
+        Assert.Equal(requests, CountLines("web.log", "getport.php"))
 
         portManagerResponse = ""
         MainForm.StartMeetingAfterGettingPorts()
@@ -97,9 +97,5 @@ Public Class HostTests
                 End Function, 10000)
         If greeting Is Nothing Then Throw lastError
         Return greeting
-    End Function
-
-    Private Function CountOf(text As String, part As String) As Integer
-        Return (text.Length - text.Replace(part, "").Length) \ part.Length
     End Function
 End Class

@@ -19,9 +19,9 @@ Public Class ToolsTests
 
     Public Sub RecordStartsTheRecorder()
         MainWindow()
-        Dim starts As Integer = LogText("recorder.log").Split(ChrW(10)).Count(Function(line) line.Contains("started"))
+        Dim starts As Integer = CountLines("recorder.log", "started")
         MainForm.ToolStripMenuItem1.PerformClick()
-        Assert.True(WaitFor(Function() LogText("recorder.log").Split(ChrW(10)).Count(Function(line) line.Contains("started: -o")) > starts))
+        Assert.True(WaitFor(Function() CountLines("recorder.log", "started: -o") > starts))
         EndRecorders()
     End Sub
 
@@ -35,11 +35,11 @@ Public Class ToolsTests
         MainForm.TextViewPassword.Text = "535353535"
         MainForm.ButtonChat.PerformClick()
         Assert.True(WaitFor(Function() LogText("xdg-open.log").Contains("/chat.php?as=1&ci=tordeno&ri=535353535")))
-        Dim starts As Integer = LogText("recorder.log").Split(ChrW(10)).Count(Function(line) line.Contains("started: -o"))
+        Dim starts As Integer = CountLines("recorder.log", "started: -o")
         Dim folders As Integer = LogText("xdg-open.log").Split(ChrW(10)).Count(Function(line) line.EndsWith("/folder.php?as=1&ci=tordeno"))
         MainForm.ButtonRecord.PerformClick()
         MainForm.ButtonFolder.PerformClick()
-        Assert.True(WaitFor(Function() LogText("recorder.log").Split(ChrW(10)).Count(Function(line) line.Contains("started: -o")) > starts))
+        Assert.True(WaitFor(Function() CountLines("recorder.log", "started: -o") > starts))
         Assert.True(WaitFor(Function() LogText("xdg-open.log").Split(ChrW(10)).Count(Function(line) line.EndsWith("/folder.php?as=1&ci=tordeno")) > folders))
         EndRecorders()
     End Sub

@@ -76,19 +76,23 @@ Public Module UiHelpers
         Return If(IO.File.Exists(StateFile(name)), IO.File.ReadAllText(StateFile(name)), "")
     End Function
 
+    Public Function CountLines(logName As String, part As String) As Integer
+        Return LogText(logName).Split(ChrW(10)).Count(Function(line) line.Contains(part))
+    End Function
+
     ''' <summary>
     ''' Starts sharing as the user does: the start button, then Allow in the confirmation; returns
     ''' once the web service knows the meeting.
     ''' </summary>
     Public Sub StartMeeting()
         MainWindow()
-        Dim registered As Integer = LogText("web.log").Split(ChrW(10)).Count(Function(line) line.Contains("registered port"))
+        Dim registered As Integer = CountLines("web.log", "registered port")
         WithDialogs(Sub() MainForm.ButtonIxleVik.PerformClick(),
                     Sub(dialog)
                         If TypeOf dialog Is FormConfirmation Then CType(dialog, FormConfirmation).Button1.PerformClick()
                     End Sub)
         Assert.True(IsHostMeetingInProgress, MainForm.TextStatusBar.Text)
-        Assert.True(WaitFor(Function() LogText("web.log").Split(ChrW(10)).Count(Function(line) line.Contains("registered port")) > registered))
+        Assert.True(WaitFor(Function() CountLines("web.log", "registered port") > registered))
     End Sub
 
     ''' <summary>

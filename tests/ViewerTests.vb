@@ -50,8 +50,4 @@ Public Class ViewerTests
         Assert.True(WaitFor(Function() LogText("xdg-open.log").Contains("/chat.php?as=1&ci=tordeno&ri=424242424&vr=3825")))
         Assert.Equal("Chat / Whiteboard", TordeNo.My.MyProject.Forms.FormTabOptions.TabPageChat.Text)
     End Sub
-
-    Private Function CountLines(logName As String, part As String) As Integer
-        Return LogText(logName).Split(ChrW(10)).Count(Function(line) line.Contains(part))
-    End Function
 End Class
