@@ -187,11 +187,11 @@ Public Class FormFileTransfer
                 currentPath = clsFileTransferClient.AddSlash(currentPath)
 
                 itemName = currentPath & itemName
-                ' Names that resolve to neither an existing file nor an existing folder are
-                ' dropped before any prompt is shown.
+                ' Names that resolve to neither an existing file nor an existing folder, and the
+                ' ".." parent row, are dropped before any prompt is shown.
                 If File.Exists(itemName) Then
                     allFilesToDelLocal.Add(itemName)
-                ElseIf Directory.Exists(itemName) Then
+                ElseIf Directory.Exists(itemName) And ListViewLocal.SelectedItems.Item(ind).Text <> ".." Then
                     allFilesToDelLocal.Add(itemName)
                 End If
             Next
@@ -274,6 +274,7 @@ Public Class FormFileTransfer
 
             'refresh local dir
             RefreshLocalDir()
+            EnableFileTransferUI()
 
         Else
             LogLocal("Select File To Delete")
@@ -534,7 +535,7 @@ Public Class FormFileTransfer
             Try
                 transferType = "UPLOAD"
                 If ListViewLocal.SelectedItems.Count > 0 Then
-                    ' Controls stay disabled from here until Timer1 sees the thread finish.
+                    ' Controls stay disabled from here until Timer1 sees the thread finish, or the list fails.
                     DisableFileTransferUI()
 
                     Dim selectedItemLen As Integer = ListViewLocal.SelectedItems.Count
@@ -553,7 +554,7 @@ Public Class FormFileTransfer
                             newItemToTransferLocal(0) = itemName
                             newItemToTransferLocal(1) = TextBoxRemoteDir.Text
                             allFilesToTransferLocal.Add(newItemToTransferLocal)
-                        ElseIf System.IO.Directory.Exists(itemName) Then
+                        ElseIf System.IO.Directory.Exists(itemName) And ListViewLocal.SelectedItems.Item(i).Text <> ".." Then
                             'if the selected item to be uploaded to GARVALIN is a directory, find all the files and folders
                             'below this directory and send all of those files and folders to the client
                             Dim allFiles As List(Of String) = clsFileTransferClient.GetFilesRecursive(itemName)
@@ -579,6 +580,7 @@ Public Class FormFileTransfer
 
             Catch ex As Exception
                 LogLocal("Error Performing Operation " & ex.Message)
+                EnableFileTransferUI()
             End Try
         End If
     End Sub
@@ -1005,7 +1007,10 @@ Public Class FormFileTransfer
             If Trim(newLocalDir) <> "" Then
                 newLocalDir = clsFileTransferClient.AddSlash(TextBoxLocalDir.Text) & newLocalDir
                 ' Success is judged by checking afterwards that the folder exists.
-                My.Computer.FileSystem.CreateDirectory(newLocalDir)
+                Try
+                    My.Computer.FileSystem.CreateDirectory(newLocalDir)
+                Catch ex As Exception
+                End Try
                 If Directory.Exists(newLocalDir) Then
                     RefreshLocalDir()
                 Else

@@ -192,15 +192,22 @@ Partial Public Class FormIxleVik
   End Sub
 
   Private Sub ToolStripMenuItemFullControl_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemFullControl.Click
-    ' Setting Checked from code raises CheckedChanged but not Click, so the confirmation, the
-    ' meeting flags and the saved settings handled in the Click handlers below are not run from
-    ' here.
+    ' Setting Checked from code raises CheckedChanged but not Click, so the confirmation in the
+    ' Click handlers below is not asked; the meeting flags, saved settings and restart follow here.
     If (ToolStripMenuItemFullControl.Checked) Then
       CheckBoxRemoteInput.Checked = True
       CheckBoxFileTransfer.Checked = True
     Else
       CheckBoxRemoteInput.Checked = False
       CheckBoxFileTransfer.Checked = False
+    End If
+    meetingRemoteInputEnabled = CheckBoxRemoteInput.Checked
+    meetingFileTransferEnabled = CheckBoxFileTransfer.Checked
+    My.Settings.MeetingRemoteInputEnabled = meetingRemoteInputEnabled
+    My.Settings.MeetingFileTransferEnabled = meetingFileTransferEnabled
+    My.Settings.Save()
+    If (IsHostMeetingInProgress = True) Then
+      UpdateVNCAndRestart()
     End If
   End Sub
 
@@ -422,7 +429,7 @@ Partial Public Class FormIxleVik
         rtServiceForceStopped = True
         runningAsService = False
         ButtonDesktopMode.Enabled = True
-        runningAsService = False
+        runningInDesktopMode = False
         ButtonDesktopMode.Enabled = True
         ButtonDesktopMode.Text = "Run in Desktop Mode"
         LogMsg("Service in Desktop Mode stopped", 0)

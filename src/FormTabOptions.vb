@@ -47,9 +47,9 @@ Public Class FormTabOptions
         ' A running host meeting with a non-blank txtNicePassOrEmail wins over the viewer
         ' password.
         If IsHostMeetingInProgress And Trim(txtNicePassOrEmail) <> "" Then
-            lastSharedFolderURL = URL_SHARED_FOLDER & "?int=1&as=1&ci=" & ci & "&ri=" & txtNicePassOrEmail & "&vr=3825"
+            lastSharedFolderURL = URL_SHARED_FOLDER & "?int=1&as=1&ci=" & ci & "&ri=" & Uri.EscapeDataString(txtNicePassOrEmail) & "&vr=3825"
         ElseIf Trim(tempNp) <> "" And Trim(tempNp) <> "Password" Then
-            lastSharedFolderURL = URL_SHARED_FOLDER & "?int=1&as=1&ci=" & ci & "&ri=" & tempNp & "&vr=3825"
+            lastSharedFolderURL = URL_SHARED_FOLDER & "?int=1&as=1&ci=" & ci & "&ri=" & Uri.EscapeDataString(tempNp) & "&vr=3825"
         Else
             lastSharedFolderURL = URL_SHARED_FOLDER & "?int=1&as=1&ci=" & ci & "&vr=3825"
             LogMsg("Meeting not yet started.", 0)
@@ -72,9 +72,9 @@ Public Class FormTabOptions
         Dim lastChatURL As String
 
         If IsHostMeetingInProgress And Trim(txtNicePassOrEmail) <> "" Then
-            lastChatURL = URL_CHAT_ROOM & "?as=1&ci=" & ci & "&ri=" & txtNicePassOrEmail & "&vr=3825"
+            lastChatURL = URL_CHAT_ROOM & "?as=1&ci=" & ci & "&ri=" & Uri.EscapeDataString(txtNicePassOrEmail) & "&vr=3825"
         ElseIf Trim(tempNp) <> "" And Trim(tempNp) <> "Password" Then
-            lastChatURL = URL_CHAT_ROOM & "?as=1&ci=" & ci & "&ri=" & tempNp & "&vr=3825"
+            lastChatURL = URL_CHAT_ROOM & "?as=1&ci=" & ci & "&ri=" & Uri.EscapeDataString(tempNp) & "&vr=3825"
         Else
             lastChatURL = URL_CHAT_ROOM & "?as=1&ci=" & ci & "&vr=3825"
             LogMsg("Meeting not yet started.", 0)

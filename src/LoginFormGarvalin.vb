@@ -13,7 +13,6 @@ Public Class LoginFormGarvalin
     Public Function IsLoginSessionValid()
         ' Only sid and isLoggedIn decide the result; sidExpiry does not.
         If sid <> "" And isLoggedIn = True Then
-            MsgBox(Now.Date - sidExpiry)
             Return True
         Else
             Return False

@@ -66,6 +66,36 @@ Public Class FileTransferTests
         IO.Directory.Delete(localFolder, True)
     End Sub
 
+    Public Sub ParentRowIsNeitherSentNorDeleted()
+        Dim window = OpenWindow()
+        Dim pane As String = IO.Path.Combine(localFolder, "pane")
+        IO.File.WriteAllText(IO.Path.Combine(localFolder, "outside.txt"), "above the pane")
+        IO.Directory.CreateDirectory(pane)
+        IO.File.WriteAllText(IO.Path.Combine(pane, "p.txt"), "in the pane")
+        window.TextBoxLocalDir.Text = pane & "\"
+        window.RefreshLocalDir()
+        WithDialogs(Sub() window.ToolStripButtonNew.PerformClick(),
+                    Sub(dialog)
+                        dialog.Controls.OfType(Of TextBox)().First().Text = "p.txt"
+                        dialog.AcceptButton.PerformClick()
+                    End Sub)
+        Assert.Contains("Could not create Folder on Local Computer", window.ToolStripStatusLabel2.Text)
+
+        SelectOnly(window.ListViewLocal, "..", "p.txt")
+        Transfer(window, window.ButtonUpload)
+        Assert.Equal("in the pane", IO.File.ReadAllText(IO.Path.Combine(StateFile("ftroot"), remoteFolder, "p.txt")))
+        Assert.DoesNotContain(remoteFolder & "/..", LogText("ftserver.log"))
+
+        SelectOnly(window.ListViewLocal, "..", "p.txt")
+        WithDialogs(Sub() window.ToolStripButtonDelete.PerformClick(), Sub(dialog) CType(dialog, DialogYesNo).OK_Button.PerformClick())
+        Assert.False(IO.File.Exists(IO.Path.Combine(pane, "p.txt")))
+        Assert.True(IO.File.Exists(IO.Path.Combine(localFolder, "outside.txt")))
+        Assert.True(window.ButtonUpload.Enabled And window.ContextMenuStrip1.Items(0).Enabled)
+        window.Close()
+        IO.Directory.Delete(IO.Path.Combine(StateFile("ftroot"), remoteFolder), True)
+        IO.Directory.Delete(localFolder, True)
+    End Sub
+
     Public Sub CancelStopsALargeTransfer()
         Dim window = OpenWindow()
         Using big As New IO.FileStream(IO.Path.Combine(localFolder, "big.bin"), IO.FileMode.Create)

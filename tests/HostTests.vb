@@ -17,6 +17,14 @@ Public Class HostTests
         Assert.Equal(fileTransfer, TordeNo.My.MySettings.Default.MeetingFileTransferEnabled)
         Assert.True(WaitFor(Function() LogText("vnchost.log").EndsWith("filetransfer=" & If(fileTransfer, "1", "0") & " remoteinput=1 localinput=1 passwd=" & hostkey & vbLf)))
 
+        ' Full Control sets both boxes, saves them and restarts the VNC host with them.
+        Dim full As Boolean = Not MainForm.ToolStripMenuItemFullControl.Checked
+        For Each wanted In {full, Not full}
+            MainForm.ToolStripMenuItemFullControl.PerformClick()
+            Assert.Equal(wanted, TordeNo.My.MySettings.Default.MeetingRemoteInputEnabled)
+            Assert.True(WaitFor(Function() LogText("vnchost.log").EndsWith("filetransfer=" & If(wanted, "1", "0") & " remoteinput=" & If(wanted, "1", "0") & " localinput=1 passwd=" & hostkey & vbLf)))
+        Next
+
         Dim vncHost As Process = procInfoVncHost
         MainForm.ButtonStopSharing.PerformClick()
         Assert.False(IsHostMeetingInProgress)

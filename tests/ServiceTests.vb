@@ -56,6 +56,7 @@ Public Class ServiceTests
         Assert.False(MainForm.ButtonLoginToViewPCs.Visible)
         Assert.Equal(3, MainForm.DataGridView1.Rows.Count)
         Assert.Equal("Options", MainForm.DataGridView1.Columns(5).Name)
+        Assert.True(TordeNo.My.MyProject.Forms.LoginFormGarvalin.IsLoginSessionValid())
     End Sub
 
     Public Sub CellClicksOpenTheirDialogs()
@@ -96,6 +97,9 @@ Public Class ServiceTests
         ci = "ixlevik"
         Assert.Equal("Invalid account. Please contact support@ixlevik.example", MessageShownBy(Sub() Invoke(MainForm, "ButtonDesktopMode_Click", Nothing, EventArgs.Empty)))
         ci = "tordeno"
+        ' Stopping a running desktop mode makes the next click offer to start it.
+        runningInDesktopMode = True
+        WithDialogs(Sub() Invoke(MainForm, "ButtonDesktopMode_Click", Nothing, EventArgs.Empty), Sub(dialog) CType(dialog, DialogYesNo).OK_Button.PerformClick())
         Dim message As String = ""
         WithDialogs(Sub() Invoke(MainForm, "ButtonDesktopMode_Click", Nothing, EventArgs.Empty),
                     Sub(dialog)

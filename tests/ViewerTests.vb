@@ -45,9 +45,9 @@ Public Class ViewerTests
 
     Public Sub ChatOpensTheMeetingsChatPage()
         MainWindow()
-        MainForm.TextViewPassword.Text = "424242424"
+        MainForm.TextViewPassword.Text = "4242+4242"
         MainForm.ChatToolStripMenuItem.PerformClick()
-        Assert.True(WaitFor(Function() LogText("xdg-open.log").Contains("/chat.php?as=1&ci=tordeno&ri=424242424&vr=3825")))
+        Assert.True(WaitFor(Function() LogText("xdg-open.log").Contains("/chat.php?as=1&ci=tordeno&ri=4242%2B4242&vr=3825")))
         Assert.Equal("Chat / Whiteboard", TordeNo.My.MyProject.Forms.FormTabOptions.TabPageChat.Text)
     End Sub
 End Class
