@@ -32,6 +32,7 @@ Partial Public Class FormIxleVik
         programMightBeRunning = True
         If CheckSSHSettings() = False Then
             LogMsg("Cannot connect, Check SSH settings file.", 0)
+            StopSharingMain(True)
             Exit Sub
         End If
         LogMsg(GetStrLocal("_MSG_CONN", "") & " 40%", 0)

@@ -202,7 +202,7 @@ Public Class LoginFormGarvalin
         ' Only the value "1" selects 2FA mode; any other value selects e-mail mode.
         Dim googAuthType = GetRemoteSetting("googauth")
         fmProgress.ProgressBarViewer.Increment(100)
-        fmProgress.Hide()
+        fmProgress.Close()
 
         If My.Settings.GarvalinUserEmail = "-" Then
             CheckBoxRememberEmail.Checked = False
