@@ -101,7 +101,7 @@ Public Class FormFileTransfer
     ''' Both panes share ContextMenuStrip1. This opens it under the button and records which pane
     ''' its commands act on.
     ''' </summary>
-    Private Sub ButtonConnect_Click(sender As Object, e As EventArgs) Handles ButtonRemoteRefresh.Click
+    Private Sub ButtonRemoteRefresh_Click(sender As Object, e As EventArgs) Handles ButtonRemoteRefresh.Click
         lastSelectedListView = "REMOTE"
         ContextMenuStrip1.Show(ButtonRemoteRefresh, New Point(0, ButtonRemoteRefresh.Height))
     End Sub
@@ -449,7 +449,7 @@ Public Class FormFileTransfer
     ''' <summary>
     ''' Same as the remote button, aimed at the local pane.
     ''' </summary>
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles ButtonLocalRefresh.Click
+    Private Sub ButtonLocalRefresh_Click(sender As Object, e As EventArgs) Handles ButtonLocalRefresh.Click
         lastSelectedListView = "LOCAL"
         ContextMenuStrip1.Show(ButtonLocalRefresh, New Point(0, ButtonRemoteRefresh.Height))
     End Sub
@@ -525,7 +525,7 @@ Public Class FormFileTransfer
     ''' Builds a list of [local source file, remote destination folder] pairs, then sends it on a
     ''' separate thread. Timer1 tracks that thread.
     ''' </summary>
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles ButtonUpload.Click
+    Private Sub ButtonUpload_Click(sender As Object, e As EventArgs) Handles ButtonUpload.Click
         'get all selected local files and Upload to garvalin server
         clsFileTransferClient.cancelRunningProcess = False
         ' ContinueAndOverwrite is declared without a return type, so its Boolean comes back as
@@ -1045,7 +1045,7 @@ Public Class FormFileTransfer
         End If
     End Sub
 
-    Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs) Handles ToolStripButtonNew.Click
+    Private Sub ToolStripButtonNew_Click(sender As Object, e As EventArgs) Handles ToolStripButtonNew.Click
         lastSelectedListView = "LOCAL"
         HandleNewDirClick()
     End Sub

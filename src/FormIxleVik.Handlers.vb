@@ -75,13 +75,13 @@ Partial Public Class FormIxleVik
   Private Sub CheckWinRDP_CheckedChanged(sender As Object, e As EventArgs) Handles CheckWinRDP.CheckedChanged
   End Sub
 
-  Private Sub SplitContainer1_Panel2_Paint(sender As Object, e As PaintEventArgs) Handles SplitContainer1.Paint
+  Private Sub SplitContainer1_Paint(sender As Object, e As PaintEventArgs) Handles SplitContainer1.Paint
   End Sub
 
   Private Sub PanelTopColor_Paint(sender As Object, e As PaintEventArgs) Handles PanelTopColor.Paint
   End Sub
 
-  Private Sub ComboLang_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles ComboLang.SelectedIndexChanged
+  Private Sub ComboLang_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboLang.SelectedIndexChanged
     ' The index maps to a resource key, e.g. index 2 reads "LN_2"; selLang is set before
     ' SetUILanguage runs.
     selLang = Trim(GetStr("LN_" + CStr(ComboLang.SelectedIndex)))
@@ -97,7 +97,7 @@ Partial Public Class FormIxleVik
   End Sub
 
 
-  Private Sub FileTransferBetaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FolderToolStripMenuItem.Click
+  Private Sub FolderToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FolderToolStripMenuItem.Click
     Dim spw As String
     spw = Trim(TextViewPassword.Text)
     ' An empty password, or one still equal to the placeholder label, is rejected with a log
@@ -134,7 +134,7 @@ Partial Public Class FormIxleVik
   End Sub
 
 
-  Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles ButtonDraw.Click
+  Private Sub ButtonDraw_Click(sender As Object, e As EventArgs) Handles ButtonDraw.Click
     HandleScreenDraw()
   End Sub
 
@@ -168,7 +168,7 @@ Partial Public Class FormIxleVik
   End Sub
 
 
-  Private Sub Button1_Click_2(sender As Object, e As EventArgs) Handles EulaOK.Click
+  Private Sub EulaOK_Click(sender As Object, e As EventArgs) Handles EulaOK.Click
     SplitContainerEULA.Visible = False
     FixFormSize()
     EnableApplication()
@@ -500,7 +500,7 @@ Partial Public Class FormIxleVik
   Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
   End Sub
 
-  Private Sub Button1_Click_3(sender As Object, e As EventArgs) Handles ButtonRefreshPCList.Click
+  Private Sub ButtonRefreshPCList_Click(sender As Object, e As EventArgs) Handles ButtonRefreshPCList.Click
 
 
     RefreshServicePCList(True)
