@@ -139,12 +139,12 @@ Public Class FormFileTransfer
         ' "<drv>C:\</drv><drv>D:\</drv>" gives two Drive rows. An empty string also parses, and
         ' then the list is left unchanged.
         doc.LoadXml("<root>" & xmlString & "</root>")
-        Dim sdirItemsXML As XmlNodeList
+        Dim driveItemsXML As XmlNodeList
         If xmlString <> "" Then
             listViewToFill.Items.Clear()
-            sdirItemsXML = doc.GetElementsByTagName("drv")
+            driveItemsXML = doc.GetElementsByTagName("drv")
 
-            For Each xmlItem In sdirItemsXML
+            For Each xmlItem In driveItemsXML
                 Dim itemName As String = xmlItem.innerText
                 Dim newlistViewItem As New ListViewItem(itemName)
                 newlistViewItem.SubItems.Add("Drive")

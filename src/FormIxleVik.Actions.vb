@@ -3,7 +3,7 @@ Partial Public Class FormIxleVik
     Private Sub FormIxleVik_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         instanceMutex = New Threading.Mutex(False, "TordeNo")
         LoadSettings()
-        hostStartProgeress = New FormProgress()
+        hostStartProgress = New FormProgress()
         makeMePresenterMenu = MakeMePresenterToolStripMenuItem
         viewNewPresenterMenu = ViewNewPresenterToolStripMenuItem
         TabOptions.ContextMenuStrip = ContextMenuStripTabOptions
@@ -186,12 +186,12 @@ Partial Public Class FormIxleVik
         If Not confirmation.allowAccess Then
             Exit Sub
         End If
-        hostStartProgeress.Reset1()
-        ShowFormInCenterOfParent(hostStartProgeress, Me)
-        hostStartProgeress.SetMessage(GetStrLocal("_MSG_CONN", ""), 10)
+        hostStartProgress.Reset1()
+        ShowFormInCenterOfParent(hostStartProgress, Me)
+        hostStartProgress.SetMessage(GetStrLocal("_MSG_CONN", ""), 10)
         portManagerResponse = GetDataFromURL1("https://meetinghost.example/pm/getport.php?ci=" & Uri.EscapeDataString(ci) & "&mn=" & Uri.EscapeDataString(meetingNum) & "&vr=3825", "GET", "", 20L)
         StartMeetingAfterGettingPorts()
-        hostStartProgeress.Hide()
+        hostStartProgress.Hide()
     End Sub
 
     Public Sub StopSharingMain(silent As Boolean)
@@ -263,12 +263,12 @@ Partial Public Class FormIxleVik
     ''' Finds the meeting of the typed password, tunnels to its port and starts the VNC viewer there.
     ''' </summary>
     Public Sub OnViewButtonPressed()
-        Dim spw As String = Trim(TextViewPassword.Text)
-        If spw = "" Or spw = GetStrLocal("_MSG_LBL_PASS", "") Then
+        Dim viewPassword As String = Trim(TextViewPassword.Text)
+        If viewPassword = "" Or viewPassword = GetStrLocal("_MSG_LBL_PASS", "") Then
             LogMsg(GetStrLocal("_MSG_WR_PASS", ""), 0)
             Exit Sub
         End If
-        Dim meetingPort As String = GetXMLValue("mt-pt", GetDataFromURL1("https://meetinghost.example/pm/find.php?pw=" & Uri.EscapeDataString(spw) & "&ci=" & Uri.EscapeDataString(ci), "GET", "", 20L))
+        Dim meetingPort As String = GetXMLValue("mt-pt", GetDataFromURL1("https://meetinghost.example/pm/find.php?pw=" & Uri.EscapeDataString(viewPassword) & "&ci=" & Uri.EscapeDataString(ci), "GET", "", 20L))
         If meetingPort = "" Then
             LogMsg(GetStrLocal("_MSG_WR_PASS", ""), 0)
             Exit Sub
@@ -277,12 +277,12 @@ Partial Public Class FormIxleVik
         TerminateGARVALINProcess(procInfoVncViewer)
         Try
             CloseSSH(viewerSshClient)
-            viewerSshClient = New SshClient(SSHServer, CInt(SSHPort), SSHUserName, SSHAPA)
+            viewerSshClient = New SshClient(SSHServer, CInt(SSHPort), SSHUserName, SSHPassword)
             viewerSshClient.Connect()
             Dim viewForward As New ForwardedPortLocal("127.0.0.1", 0, "127.0.0.1", CUInt(meetingPort))
             viewerSshClient.AddForwardedPort(viewForward)
             viewForward.Start()
-            ExecCmd(GetUserSetting("VNCViewer"), "-host 127.0.0.1 -port " & viewForward.BoundPort & " -passwd " & spw, procInfoVncViewer, False, False, GetAppPath())
+            ExecCmd(GetUserSetting("VNCViewer"), "-host 127.0.0.1 -port " & viewForward.BoundPort & " -passwd " & viewPassword, procInfoVncViewer, False, False, GetAppPath())
             FolderToolStripMenuItem.Visible = True
             ChatToolStripMenuItem.Visible = True
         Catch ex As Exception
@@ -311,10 +311,10 @@ Partial Public Class FormIxleVik
     End Sub
 
     Sub HandleChatClick()
-        FormTabOptions.niceP = CurrentMeetingPassword()
+        FormTabOptions.nicePassword = CurrentMeetingPassword()
         FormTabOptions.Show()
         FormTabOptions.TabOptions.SelectedTab = FormTabOptions.TabPageChat
-        FormTabOptions.OpenChatPageForViewer(FormTabOptions.niceP)
+        FormTabOptions.OpenChatPageForViewer(FormTabOptions.nicePassword)
     End Sub
 
     Sub OpenFileTransferOfViewerById(password As String)

@@ -98,12 +98,12 @@ Partial Public Class FormIxleVik
 
 
   Private Sub FolderToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FolderToolStripMenuItem.Click
-    Dim spw As String
-    spw = Trim(TextViewPassword.Text)
+    Dim viewPassword As String
+    viewPassword = Trim(TextViewPassword.Text)
     ' An empty password, or one still equal to the placeholder label, is rejected with a log
     ' message.
-    If (spw <> "" And spw <> GetStrLocal("_MSG_LBL_PASS", "")) Then
-      OpenFileTransferOfViewerById(spw)
+    If (viewPassword <> "" And viewPassword <> GetStrLocal("_MSG_LBL_PASS", "")) Then
+      OpenFileTransferOfViewerById(viewPassword)
     Else
       LogMsg(CStr(GetStrLocal("_MSG_WR_PASS", "")), 0)
     End If
@@ -442,7 +442,7 @@ Partial Public Class FormIxleVik
       If (msg.DialogResult = DialogResult.OK = True) Then
         ' Admin rights and the installed executable are checked before any service or process is
         ' touched; either failure returns with nothing changed.
-        If (HasAdminPermmisionsShowUI() = False) Then
+        If (HasAdminPermissionsShowUI() = False) Then
           Exit Sub
         End If
         If (IO.File.Exists(srvVNCFilePathName) = False) Then

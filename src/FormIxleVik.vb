@@ -6,7 +6,7 @@ Partial Public Class FormIxleVik
     Inherits System.Windows.Forms.Form
     Dim makeMePresenterMenu
     Dim viewNewPresenterMenu
-    Dim hostStartProgeress As FormProgress
+    Dim hostStartProgress As FormProgress
     ''' <summary>
     ''' Needs portManagerResponse to be filled already. A runtime error skips all remaining steps
     ''' and only logs a retry message.
@@ -20,7 +20,7 @@ Partial Public Class FormIxleVik
             StopSharingMain(True)
             Exit Sub
         End If
-        hostStartProgeress.Show()
+        hostStartProgress.Show()
         Dim tempNo As String = Trim(GetXMLValue(AUTO_DISCONNECT_TIME, portManagerResponse))
         ' An empty value keeps the previous timeout. A value that is not a number makes CInt fail
         ' and jumps to err_.
@@ -36,14 +36,14 @@ Partial Public Class FormIxleVik
             Exit Sub
         End If
         LogMsg(GetStrLocal("_MSG_CONN", "") & " 40%", 0)
-        hostStartProgeress.ProgressBarViewer.Increment(10)
+        hostStartProgress.ProgressBarViewer.Increment(10)
         GenerateHostKey()
         LogMsg(GetStrLocal("_MSG_CONN", "") & " 50%", 0)
-        hostStartProgeress.ProgressBarViewer.Increment(10)
+        hostStartProgress.ProgressBarViewer.Increment(10)
         p2pSrv = GetXMLValue("pps", portManagerResponse)
         ' Each later stage runs only while the progress form is still visible, so hiding it stops
         ' the start sequence without an error message.
-        If hostStartProgeress.Visible = True Then
+        If hostStartProgress.Visible = True Then
             If P2PACTIVE Then
                 ' Any pps value other than "auto" turns P2PACTIVE off, so later checks in this
                 ' session skip P2P.
@@ -54,11 +54,11 @@ Partial Public Class FormIxleVik
                 End If
             End If
             LogMsg(GetStrLocal("_MSG_CONN", "") & " 55%", 0)
-            hostStartProgeress.ProgressBarViewer.Increment(10)
-            If hostStartProgeress.Visible = True Then
+            hostStartProgress.ProgressBarViewer.Increment(10)
+            If hostStartProgress.Visible = True Then
                 ' Cancel is disabled before the tunnel and host start, so that step cannot be
                 ' cancelled from the progress form once it begins.
-                hostStartProgeress.DisableCancelButton()
+                hostStartProgress.DisableCancelButton()
                 If StartServerWithCurrentSSHPort() Then
                     LogMsg(GetStrLocal("_MSG_CONN", "") & " 85%", 0)
                     UpdateUIPostHostStart()
@@ -84,8 +84,8 @@ err_:
         ' The loop runs only while IsHostMeetingInProgress is True, which UpdateUIPostHostStart
         ' sets before this method is called; calling this first would end the keep-alive thread at
         ' once.
-        Dim t As New Threading.Thread(Sub() SSHKeepAliveOkTest())
-        t.Start()
+        Dim keepAliveThread As New Threading.Thread(Sub() SSHKeepAliveOkTest())
+        keepAliveThread.Start()
         Dim passwordToSend As String = ""
         ' This must match the password shown in UpdateUIPostHostStart, or the user sees a
         ' different password from the one sent.
@@ -94,8 +94,8 @@ err_:
         Else
             passwordToSend = hostkey
         End If
-        Dim y As New Threading.Thread(Sub() ConnectHostDelayed(passwordToSend))
-        y.Start()
+        Dim connectThread As New Threading.Thread(Sub() ConnectHostDelayed(passwordToSend))
+        connectThread.Start()
     End Sub
     Public Sub SSHKeepAliveOkTest()
         While (IsHostMeetingInProgress)
@@ -142,7 +142,7 @@ err_:
         Dim responseContent As String
         If portManagerResponse = "" Then
             canProceed = False
-            hostStartProgeress.Hide()
+            hostStartProgress.Hide()
             LogDebug("Port manager Response is Empty")
         Else
             responseContent = portManagerResponse
@@ -153,7 +153,7 @@ err_:
             If required = "true" Then
                 Dim upMsgString As String = GetXMLValue("up-msg", responseContent)
                 LogMsg(upMsgString, 0)
-                hostStartProgeress.Hide()
+                hostStartProgress.Hide()
                 MsgBoxGarvalin(upMsgString)
                 canProceed = False
             Else
@@ -178,7 +178,7 @@ err_:
                     wosServer = wosServerString
                 End If
                 If GetXMLValue("pop-sh", responseContent) = "true" Then
-                    hostStartProgeress.Hide()
+                    hostStartProgress.Hide()
                     MsgBoxGarvalin(GetXMLValue("pop-msg", responseContent))
                 End If
             End If
@@ -198,7 +198,7 @@ err_:
         If Trim(SSHUserName) = "" Then
             tempstr = tempstr & vbCrLf & "Check UI or settings.ini file, SSHUserName is missing"
         End If
-        If Trim(SSHAPA) = "" Then
+        If Trim(SSHPassword) = "" Then
             tempstr = tempstr & vbCrLf & "Check UI or settings.ini file, SSHPassword is missing"
         End If
         If Trim(SSHPort) = "" Then

@@ -9,8 +9,8 @@ Public Class FormTabOptions
     ''' <summary>
     ''' Last address opened per tab, so an unchanged address is not reloaded.
     ''' </summary>
-    Private lastSharedFolderURLL As String, lastChatURLL As String
-    Public niceP As String
+    Private lastSharedFolderURL As String, lastChatURL As String
+    Public nicePassword As String
     Private Sub SplitContainer1_Panel2_Paint(sender As Object, e As PaintEventArgs)
 
     End Sub
@@ -26,63 +26,63 @@ Public Class FormTabOptions
     End Sub
 
     Private Sub TabPageFolder_Enter(sender As Object, e As EventArgs) Handles TabPageFolder.Enter
-        OpenSharedFolderForViewer(niceP)
+        OpenSharedFolderForViewer(nicePassword)
 
 
     End Sub
 
     Private Sub TabPageChat_Enter(sender As Object, e As EventArgs) Handles TabPageChat.Enter
-        OpenChatPageForViewer(niceP)
+        OpenChatPageForViewer(nicePassword)
     End Sub
 
-    Public Sub OpenSharedFolderForViewer(Optional ByVal tempNp As String = "")
+    Public Sub OpenSharedFolderForViewer(Optional ByVal password As String = "")
         ' An empty argument, including the default, falls back to the viewer password box on
         ' FormIxleVik.
-        If tempNp = "" Then
-            tempNp = FormIxleVik.TextViewPassword.Text
+        If password = "" Then
+            password = FormIxleVik.TextViewPassword.Text
         End If
 
-        Dim lastSharedFolderURL As String
+        Dim sharedFolderURL As String
 
         ' A running host meeting with a non-blank txtNicePassOrEmail wins over the viewer
         ' password.
         If IsHostMeetingInProgress And Trim(txtNicePassOrEmail) <> "" Then
-            lastSharedFolderURL = URL_SHARED_FOLDER & "?int=1&as=1&ci=" & ci & "&ri=" & Uri.EscapeDataString(txtNicePassOrEmail) & "&vr=3825"
-        ElseIf Trim(tempNp) <> "" And Trim(tempNp) <> "Password" Then
-            lastSharedFolderURL = URL_SHARED_FOLDER & "?int=1&as=1&ci=" & ci & "&ri=" & Uri.EscapeDataString(tempNp) & "&vr=3825"
+            sharedFolderURL = URL_SHARED_FOLDER & "?int=1&as=1&ci=" & ci & "&ri=" & Uri.EscapeDataString(txtNicePassOrEmail) & "&vr=3825"
+        ElseIf Trim(password) <> "" And Trim(password) <> "Password" Then
+            sharedFolderURL = URL_SHARED_FOLDER & "?int=1&as=1&ci=" & ci & "&ri=" & Uri.EscapeDataString(password) & "&vr=3825"
         Else
-            lastSharedFolderURL = URL_SHARED_FOLDER & "?int=1&as=1&ci=" & ci & "&vr=3825"
+            sharedFolderURL = URL_SHARED_FOLDER & "?int=1&as=1&ci=" & ci & "&vr=3825"
             LogMsg("Meeting not yet started.", 0)
         End If
 
-        If Me.lastSharedFolderURLL <> lastSharedFolderURL Then
-            Me.lastSharedFolderURLL = lastSharedFolderURL
+        If Me.lastSharedFolderURL <> sharedFolderURL Then
+            Me.lastSharedFolderURL = sharedFolderURL
 
             ' The local loading page goes first; DoEvents lets it start before the remote request.
             WebBrowserFolder.Navigate(GetAppPath() & "/loading.html")
             Application.DoEvents()
-            WebBrowserFolder.Navigate(lastSharedFolderURL)
+            WebBrowserFolder.Navigate(sharedFolderURL)
         End If
     End Sub
 
-    Public Sub OpenChatPageForViewer(Optional ByVal tempNp As String = "")
-        If tempNp = "" Then
-            tempNp = FormIxleVik.TextViewPassword.Text
+    Public Sub OpenChatPageForViewer(Optional ByVal password As String = "")
+        If password = "" Then
+            password = FormIxleVik.TextViewPassword.Text
         End If
-        Dim lastChatURL As String
+        Dim chatURL As String
 
         If IsHostMeetingInProgress And Trim(txtNicePassOrEmail) <> "" Then
-            lastChatURL = URL_CHAT_ROOM & "?as=1&ci=" & ci & "&ri=" & Uri.EscapeDataString(txtNicePassOrEmail) & "&vr=3825"
-        ElseIf Trim(tempNp) <> "" And Trim(tempNp) <> "Password" Then
-            lastChatURL = URL_CHAT_ROOM & "?as=1&ci=" & ci & "&ri=" & Uri.EscapeDataString(tempNp) & "&vr=3825"
+            chatURL = URL_CHAT_ROOM & "?as=1&ci=" & ci & "&ri=" & Uri.EscapeDataString(txtNicePassOrEmail) & "&vr=3825"
+        ElseIf Trim(password) <> "" And Trim(password) <> "Password" Then
+            chatURL = URL_CHAT_ROOM & "?as=1&ci=" & ci & "&ri=" & Uri.EscapeDataString(password) & "&vr=3825"
         Else
-            lastChatURL = URL_CHAT_ROOM & "?as=1&ci=" & ci & "&vr=3825"
+            chatURL = URL_CHAT_ROOM & "?as=1&ci=" & ci & "&vr=3825"
             LogMsg("Meeting not yet started.", 0)
         End If
 
-        If Me.lastChatURLL <> lastChatURL Then
-            Me.lastChatURLL = lastChatURL
-            OpenBrowser(lastChatURL)
+        If Me.lastChatURL <> chatURL Then
+            Me.lastChatURL = chatURL
+            OpenBrowser(chatURL)
         End If
     End Sub
     Private Sub FormTabOptions_Load(sender As Object, e As EventArgs) Handles Me.Load

@@ -16,7 +16,7 @@ Public Module ModIxleVik
     Public SSHServer As String = ""
     Public SSHServerBak As String = ""
     Public SSHUserName As String = ""
-    Public SSHAPA As String = ""
+    Public SSHPassword As String = ""
     Public SSHPort As String = ""
     Public portRegisteredAtSSHServer As Integer = 0
     Public portRegisteredAtSSHServerBak As Integer = 0
@@ -68,7 +68,7 @@ Public Module ModIxleVik
     Public Function ReconnectSSH() As Boolean
         Try
             CloseSSH(sshClient)
-            sshClient = New SshClient(SSHServer, CInt(SSHPort), SSHUserName, SSHAPA)
+            sshClient = New SshClient(SSHServer, CInt(SSHPort), SSHUserName, SSHPassword)
             sshClient.Connect()
             Dim vncForward As New ForwardedPortRemote("127.0.0.1", CUInt(portRegisteredAtSSHServer), "127.0.0.1", CUInt(GetUserSetting("VNCPort")))
             sshClient.AddForwardedPort(vncForward)

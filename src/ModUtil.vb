@@ -69,7 +69,7 @@ Public Module ModUtil
         SSHServer = GetUserSetting("SSHServer")
         SSHServerBak = SSHServer
         SSHUserName = GetUserSetting("SSHUserName")
-        SSHAPA = GetUserSetting("SSHPassword")
+        SSHPassword = GetUserSetting("SSHPassword")
         SSHPort = GetUserSetting("SSHPort")
         ci = GetUserSetting("ci")
         FIXED_SERVER = GetUserSetting("FIXED_SERVER") = "True"
@@ -238,7 +238,7 @@ Public Module ModUtil
         Return GetAppPath()
     End Function
 
-    Public Function HasAdminPermmisionsShowUI() As Boolean
+    Public Function HasAdminPermissionsShowUI() As Boolean
         Dim principal As New Security.Principal.WindowsPrincipal(Security.Principal.WindowsIdentity.GetCurrent())
         If principal.IsInRole(Security.Principal.WindowsBuiltInRole.Administrator) Then
             Return True
