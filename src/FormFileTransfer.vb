@@ -1118,7 +1118,7 @@ Public Class FormFileTransfer
         LogDebug("Connect using port: " & clsFileTransferClient.defaultFTPort)
         Try
             RefreshLocalDir()
-            pleaseWaitForm.SetMessage(GetStrLocal("_MSG_CONN", "") & "", 50)
+            pleaseWaitForm.SetMessage(GetStrLocal("_MSG_CONN", ""), 50)
             If RefreshRemoteDir() Then
                 LogLocal(GetStrLocal("_READY", ""))
             Else

@@ -105,7 +105,7 @@ Partial Public Class FormIxleVik
     If (viewPassword <> "" And viewPassword <> GetStrLocal("_MSG_LBL_PASS", "")) Then
       OpenFileTransferOfViewerById(viewPassword)
     Else
-      LogMsg(CStr(GetStrLocal("_MSG_WR_PASS", "")), 0)
+      LogMsg(GetStrLocal("_MSG_WR_PASS", ""), 0)
     End If
   End Sub
 
@@ -402,9 +402,7 @@ Partial Public Class FormIxleVik
     ' get-content -wait keeps reading and prints lines as they are appended to the log.
     Dim args As String = "get-content '" + pspath + "\debugmsg.txt' -wait"
 
-    Dim cmd As String = args
-
-    ExecCmd(ploc, cmd, GetProcessInfoEmpty, True, False, "")
+    ExecCmd(ploc, args, GetProcessInfoEmpty, True, False, "")
 
 
   End Sub
@@ -425,7 +423,7 @@ Partial Public Class FormIxleVik
       msg.LabelMessage.Text = "Stop Desktop Mode?"
 
       ShowFormInCenterOfParentDialog(msg, Me)
-      If (msg.DialogResult = DialogResult.OK = True) Then
+      If (msg.DialogResult = DialogResult.OK) Then
         rtServiceForceStopped = True
         runningAsService = False
         ButtonDesktopMode.Enabled = True
@@ -439,7 +437,7 @@ Partial Public Class FormIxleVik
       Dim msg = New DialogYesNo()
       msg.LabelMessage.Text = "Run in Desktop Mode?" + vbNewLine + "Continue if Install Service has not worked on your PC."
       ShowFormInCenterOfParentDialog(msg, Me)
-      If (msg.DialogResult = DialogResult.OK = True) Then
+      If (msg.DialogResult = DialogResult.OK) Then
         ' Admin rights and the installed executable are checked before any service or process is
         ' touched; either failure returns with nothing changed.
         If (HasAdminPermissionsShowUI() = False) Then

@@ -21,11 +21,11 @@ Partial Public Class FormIxleVik
             Exit Sub
         End If
         hostStartProgress.Show()
-        Dim tempNo As String = Trim(GetXMLValue(AUTO_DISCONNECT_TIME, portManagerResponse))
+        Dim autoDisconnectTime As String = Trim(GetXMLValue(AUTO_DISCONNECT_TIME, portManagerResponse))
         ' An empty value keeps the previous timeout. A value that is not a number makes CInt fail
         ' and jumps to err_.
-        If tempNo <> "" Then
-            autoDisconnectTimeSecs = CInt(Trim(GetXMLValue(AUTO_DISCONNECT_TIME, portManagerResponse)))
+        If autoDisconnectTime <> "" Then
+            autoDisconnectTimeSecs = CInt(autoDisconnectTime)
             LogDebug(AUTO_DISCONNECT_TIME + ":" + CStr(autoDisconnectTimeSecs))
         End If
         exitURL = GetXMLValue("ur-5", portManagerResponse)
@@ -123,7 +123,7 @@ err_:
         durationHours = 0
         durationMins = 0
         durationSecs = 0
-        SplashScreen.TextMsg.Text = CStr(GetStrLocal("_LBL_YOU_SHARE", ""))
+        SplashScreen.TextMsg.Text = GetStrLocal("_LBL_YOU_SHARE", "")
         SplashScreen.Show()
         TextRemotePassword.SelectAll()
         TextRemotePassword.Focus()
@@ -167,7 +167,7 @@ err_:
                     ' fixed and the current name contains the default host.
                     If Trim(GetXMLValue("svr-mid", responseContent)) <> "" And InStr(LCase(SSHServer), "meetinghost.example") > 0 Then
                         SetSSHServer(GetXMLValue("svr-mid", responseContent), False)
-                        SSHServerBak = (GetXMLValue("svr-mid-b", responseContent))
+                        SSHServerBak = GetXMLValue("svr-mid-b", responseContent)
                     End If
                     If GetXMLValue("no-pop-sh", responseContent) = "true" Then
                         LogMsg(GetXMLValue("no-pop-msg", responseContent), 0)

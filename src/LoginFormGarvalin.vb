@@ -53,21 +53,14 @@ Public Class LoginFormGarvalin
         pretext = GetMd5Hash(pretext.ToLower)
         postValue(3, 0) = "reqinappau"
         postValue(3, 1) = pretext
-        Dim responseX As Object
-
-
         Dim resp = PostRemoteValue("https://remote-support.example/live/login/index.php/home/verifylogin", postValue)
 
-
-        responseX = resp
-
         Try
-            Dim JSONStr As String = CStr(responseX)
 
             Dim serializer As JavaScriptSerializer = New JavaScriptSerializer()
             ' A missing key or a non-JSON reply throws here and falls through to the error status
             ' below.
-            Dim Response As Dictionary(Of String, String) = serializer.Deserialize(Of Dictionary(Of String, String))(JSONStr)
+            Dim Response As Dictionary(Of String, String) = serializer.Deserialize(Of Dictionary(Of String, String))(resp)
 
             Dim QueryResponse As String = Response("ci")
             Dim QueryResponseResp As String = Response("resp")
@@ -126,19 +119,12 @@ Public Class LoginFormGarvalin
         postValue(1, 1) = pass
         postValue(2, 0) = "ci"
         postValue(2, 1) = ci
-        Dim responseX As Object
-
-
         Dim resp = PostRemoteValue(pageURL, postValue)
 
-
-        responseX = resp
-
         Try
-            Dim JSONStr As String = CStr(responseX)
 
             Dim serializer As JavaScriptSerializer = New JavaScriptSerializer()
-            Dim Response As Dictionary(Of String, String) = serializer.Deserialize(Of Dictionary(Of String, String))(JSONStr)
+            Dim Response As Dictionary(Of String, String) = serializer.Deserialize(Of Dictionary(Of String, String))(resp)
 
             Dim QueryResponse As String = Response("ci")
             Dim QueryResponseResp As String = Response("gauth")
